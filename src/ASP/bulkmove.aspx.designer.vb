@@ -5,6 +5,7 @@ Option Explicit On
 Namespace ASP
     Public Class admin_passwords_bulkmove_aspx
         Inherits Global.admin_passwords_bulkmove
+        Implements Global.System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
 
