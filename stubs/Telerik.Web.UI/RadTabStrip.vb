@@ -9,7 +9,7 @@ Namespace Telerik.Web.UI
     End Enum
 
     Public Class RadTabStrip
-        Inherits WebControl
+        Inherits Panel
 
         Public ReadOnly Property Tabs As New RadTabCollection
         Public Property Orientation As TabStripOrientation
@@ -17,12 +17,6 @@ Namespace Telerik.Web.UI
         Public Property MultiPageID As String
         Public Property Skin As String
         Public Property CausesValidation As Boolean
-
-        Protected Overrides ReadOnly Property TagKey As HtmlTextWriterTag
-            Get
-                Return HtmlTextWriterTag.Div
-            End Get
-        End Property
 
         Protected Overrides Sub RenderContents(ByVal writer As HtmlTextWriter)
             For Each tab As RadTab In Tabs
@@ -46,15 +40,9 @@ Namespace Telerik.Web.UI
 
     ''' <summary>Renders only the page view at SelectedIndex.</summary>
     Public Class RadMultiPage
-        Inherits WebControl
+        Inherits Panel
 
         Public Property SelectedIndex As Integer
-
-        Protected Overrides ReadOnly Property TagKey As HtmlTextWriterTag
-            Get
-                Return HtmlTextWriterTag.Div
-            End Get
-        End Property
 
         Protected Overrides Sub RenderContents(ByVal writer As HtmlTextWriter)
             Dim index As Integer = 0
