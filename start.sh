@@ -15,7 +15,6 @@ RUN_DIR=$(realpath -m "${RUN_DIR:-run}")
 mkdir -p "$RUN_DIR/tmp"
 touch "$RUN_DIR/htpasswd"
 cat > "$RUN_DIR/nginx.conf" <<CONF
-user root;
 daemon off;
 pid $RUN_DIR/nginx.pid;
 error_log $RUN_DIR/error.log;
@@ -41,7 +40,6 @@ http {
 }
 CONF
 
-export MONO_IOMAP=all
 fastcgi-mono-server4 /applications=/:"$WEB_ROOT"/ /socket=tcp:127.0.0.1:$FASTCGI_PORT > "$RUN_DIR/fastcgi.log" 2>&1 &
 fastcgi=$!
 nginx -c "$RUN_DIR/nginx.conf" -p "$RUN_DIR" &

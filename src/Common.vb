@@ -29,7 +29,7 @@ Namespace Passwordstate
                 ".stLink2 { display: inline-block; padding: 4px 12px; margin-left: 4px; background-color: #0072C6; color: #FFFFFF; text-decoration: none; }" & Environment.NewLine &
                 ".stLink2:hover { background-color: #005A9E; }" & Environment.NewLine &
                 ".stLink2_Disabled { display: inline-block; padding: 4px 12px; margin-left: 4px; background-color: #CCCCCC; color: #888888; text-decoration: none; cursor: default; }" & Environment.NewLine &
-                ".rbClear { height: 24px; cursor: pointer; }" & Environment.NewLine &
+                ".rbClear { height: 24px; cursor: pointer; background: #EEEEEE no-repeat center url(""data:image/svg+xml,%3Csvg xmlns='http://www.w3.org/2000/svg' width='10' height='10'%3E%3Cpath d='M1 1L9 9M9 1L1 9' stroke='%23333333' stroke-width='2'/%3E%3C/svg%3E""); }" & Environment.NewLine &
                 "</style>"
         End Function
 

@@ -50,7 +50,7 @@ Public Class PageHost
             Threading.Thread.Sleep(500)
             Try
                 If New Browser(Me, "admin").Open().Status <> 502 Then Exit Do
-            Catch ex As HttpRequestException
+            Catch ex As AggregateException
             End Try
         Loop Until DateTime.Now > started.AddSeconds(120)
         Seed()
