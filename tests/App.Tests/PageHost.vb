@@ -61,7 +61,7 @@ Public Class PageHost
     ''' other generic field settings. \Web holds "root" and the reset-enabled "admin", \IT\Servers "sa".
     ''' </summary>
     Public Sub Seed()
-        Execute("DELETE FROM Auditing; DELETE FROM Passwords; DELETE FROM PasswordLists; DELETE FROM SecurityAdminRoles;
+        Query("DELETE FROM Auditing; DELETE FROM Passwords; DELETE FROM PasswordLists; DELETE FROM SecurityAdminRoles;
             INSERT INTO SecurityAdminRoles VALUES ('admin', 'PS Password Lists'), ('user', 'PS Auditing');
             INSERT INTO PasswordLists (PasswordListID, PasswordList, Description, TreePath, Folder, GenericFieldSettings) VALUES
                 (1, 'Web', 'Web servers', '\', 0, 'A'), (2, 'IT', '', '\', 1, 'A'), (3, 'Servers', '', '\IT', 0, 'A'), (4, 'Finance', '', '\', 0, 'B');
@@ -81,10 +81,6 @@ Public Class PageHost
             Return String.Join(";", rows)
         End Using
     End Function
-
-    Public Sub Execute(ByVal sql As String)
-        Query(sql)
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Process.Start("kill", Server.Id.ToString()).WaitForExit()
