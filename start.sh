@@ -1,12 +1,12 @@
 #!/usr/bin/env bash
 # Builds the page, creates its database from the schema when it is absent, and serves it on
 # 127.0.0.1: fastcgi-mono-server4 behind nginx, with nginx's basic authentication as the sign-in.
-# Settings: PORT (8080), FASTCGI_PORT (PORT + 1), WEB_ROOT (web), RUN_DIR (run: nginx's files and
+# Settings: PORT (8080; FastCGI takes PORT + 1), WEB_ROOT (web), RUN_DIR (run: nginx's files and
 # the password file), NO_BUILD=1 to serve what is built already. Stops both servers on exit.
 set -eu
 cd "$(dirname "$0")"
 PORT=${PORT:-8080}
-FASTCGI_PORT=${FASTCGI_PORT:-$((PORT + 1))}
+FASTCGI_PORT=$((PORT + 1))
 WEB_ROOT=$(realpath "${WEB_ROOT:-web}")
 RUN_DIR=$(realpath -m "${RUN_DIR:-run}")
 

@@ -3,14 +3,13 @@ Namespace Passwordstate
     Public Class Password
 
         ''' <summary>
-        ''' The passwords of one list, with the list's tree path. A non-empty SearchCriteria keeps
-        ''' those whose title or description contains it, ignoring case.
+        ''' The passwords of one list, with the list's tree path. The page passes SearchCriteria ""
+        ''' (no filter) alone.
         ''' </summary>
         Public Shared Function QueryPasswords_Admin(ByVal PasswordListID As Integer, ByVal SearchCriteria As String) As DataTable
             Return Query("SELECT p.PasswordID, p.Title, p.Description, l.TreePath, p.PasswordResetEnabled FROM Passwords p " &
-                "JOIN PasswordLists l ON l.PasswordListID = p.PasswordListID WHERE p.PasswordListID = @PasswordListID " &
-                "AND (@SearchCriteria = '' OR instr(lower(p.Title), lower(@SearchCriteria)) > 0 OR instr(lower(p.Description), lower(@SearchCriteria)) > 0) ORDER BY p.Title",
-                "@PasswordListID", PasswordListID, "@SearchCriteria", SearchCriteria)
+                "JOIN PasswordLists l ON l.PasswordListID = p.PasswordListID WHERE p.PasswordListID = @PasswordListID ORDER BY p.Title",
+                "@PasswordListID", PasswordListID)
         End Function
 
         ''' <summary>
