@@ -16,6 +16,7 @@ mkdir -p "$RUN_DIR/tmp"
 touch "$RUN_DIR/htpasswd"
 cat > "$RUN_DIR/nginx.conf" <<CONF
 daemon off;
+user $(id -un) $(id -gn);
 pid $RUN_DIR/nginx.pid;
 error_log $RUN_DIR/error.log;
 events { }

@@ -5,9 +5,9 @@ Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' Serves the built page through the project's start.sh (nginx and fastcgi-mono-server4 on a
-''' loopback port of its own) over a copy of the web root, with a fresh database made from the
-''' shipped schema. Users "admin" (who holds the "PS Password Lists" role) and "user" sign in with
-''' password "pw".
+''' loopback port of its own) over a copy of the web root, in a folder that only its owner can
+''' enter, with a fresh database made from the shipped schema. Users "admin" (who holds the
+''' "PS Password Lists" role) and "user" sign in with password "pw".
 ''' </summary>
 Public Class PageHost
     Implements IDisposable
@@ -26,6 +26,7 @@ Public Class PageHost
             repo = Path.GetDirectoryName(repo.TrimEnd("/"c))
         Loop
         Directory.CreateDirectory(Path.Combine(Folder, "run"))
+        Process.Start("chmod", "700 """ & Folder & """").WaitForExit()
         Process.Start("cp", "-r """ & Path.Combine(repo, "web") & """ """ & Folder & """").WaitForExit()
         File.Delete(Path.Combine(Folder, "web/App_Data/security.db"))
         If passiveNode Then
