@@ -285,11 +285,11 @@ Public Class admin_passwords_bulkmove
     End Sub
 
     ''' <summary>
-    ''' Marks every listed password as selected, whether or not the item is enabled.
+    ''' Marks every enabled password as selected; disabled ones can't be copied or moved.
     ''' </summary>
     Protected Sub SelectAllButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllButton.Click
         For Each item As RadListBoxItem In SourcePasswords.Items
-            item.Selected = True
+            item.Selected = item.Enabled
         Next
     End Sub
 
@@ -324,17 +324,17 @@ Public Class admin_passwords_bulkmove
         Dim sourceTreePath As String
         For Each item As RadListBoxItem In SourcePasswords.SelectedItems
 
-            ' These names and tree paths come from the selected item of each list box, not from
-            ' item, so they are the same on every pass.
-            sourcePasswordListText = SourcePasswordLists.Items(SourcePasswordLists.SelectedItem.Index).Attributes("PasswordList")
+            ' The source list's name and tree path come from item, which ShowPasswords tagged with
+            ' its own list; the destination's come from the destination box's selected item.
+            sourcePasswordListText = item.Attributes("PasswordList")
             destinationPasswordListText = DestinationPasswordList.Items(DestinationPasswordList.SelectedItem.Index).Attributes("PasswordList")
-            sourceTreePath = SourcePasswordLists.Items(SourcePasswordLists.SelectedItem.Index).Attributes("TreePath")
+            sourceTreePath = item.Attributes("TreePath")
             destinationTreePath = DestinationPasswordList.Items(DestinationPasswordList.SelectedItem.Index).Attributes("TreePath")
 
             ' Any value other than "Move" goes to CopyPassword, and that value is passed along
             ' unchanged.
             If CopyMoveRadioList.SelectedValue = "Move" Then
-                Password.MovePassword(item.Value, DestinationPasswordList.SelectedItem.Value, destinationPasswordListText, SourcePasswordLists.SelectedItem.Value, sourcePasswordListText, sourceTreePath, destinationTreePath)
+                Password.MovePassword(item.Value, DestinationPasswordList.SelectedItem.Value, destinationPasswordListText, item.Attributes("PasswordListID"), sourcePasswordListText, sourceTreePath, destinationTreePath)
             Else
                 Password.CopyPassword(item.Value, DestinationPasswordList.SelectedItem.Value, destinationPasswordListText, sourcePasswordListText, CopyMoveRadioList.SelectedValue, sourceTreePath, destinationTreePath)
             End If
@@ -392,6 +392,9 @@ Public Class admin_passwords_bulkmove
                 item2.Value = dr("PasswordID")
                 item2.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
                 item2.ImageUrl = item1.ImageUrl
+                item2.Attributes.Add("PasswordListID", item1.Value)
+                item2.Attributes.Add("PasswordList", item1.Attributes("PasswordList"))
+                item2.Attributes.Add("TreePath", item1.Attributes("TreePath"))
                 Me.SourcePasswords.Items.Insert(counter, item2)
 
                 ' Reset-enabled passwords are blocked only when copying; a move leaves them

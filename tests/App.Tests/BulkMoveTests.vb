@@ -76,10 +76,11 @@ Public Class BulkMoveTests
     End Sub
 
     <Fact>
-    Public Sub SelectAllSelectsEveryPassword()
+    Public Sub SelectAllSelectsEveryEnabledPassword()
         ShowPasswordsOf("\Web", "\IT\Servers")
         Page.Post("SelectAllButton")
-        Assert.Equal({"admin", "root", "sa"}, Page.Items("SourcePasswords", "selected"))
+        ' The reset-enabled "admin" is disabled while copying, so it stays unselected.
+        Assert.Equal({"root", "sa"}, Page.Items("SourcePasswords", "selected"))
     End Sub
 
     <Fact>
@@ -110,6 +111,22 @@ Public Class BulkMoveTests
         Assert.Equal(rootRows, Host.Query("SELECT PasswordListID, IFNULL(LinkedPasswordID, '') FROM Passwords WHERE Title = 'root' AND UserName = 'root' AND Password = 'secret' ORDER BY PasswordListID"))
         Assert.Equal("admin|1|" & activity & "|From list 'Web' (Tree Path = \) to list 'Servers' (Tree Path = \IT)",
                      Host.Query("SELECT UserID, PasswordID, Activity, Description FROM Auditing"))
+    End Sub
+
+    <Fact>
+    Public Sub CopyFromSeveralListsAuditsEachPasswordsOwnList()
+        ShowPasswordsOf("\Web", "\IT\Servers")
+        ' A new source filter drops the source list selection and keeps the passwords.
+        Page.SetField("tbAvailableFilter", "e")
+        Page.Post("tbAvailableFilter")
+        Page.SelectItems("SourcePasswords", "root", "sa")
+        Page.SelectItems("DestinationPasswordList", "\IT\Servers")
+        Page.Post("MoveButton")
+
+        Assert.Equal(200, Page.Status)
+        Assert.Equal("1|From list 'Web' (Tree Path = \) to list 'Servers' (Tree Path = \IT);" &
+                     "3|From list 'Servers' (Tree Path = \IT) to list 'Servers' (Tree Path = \IT)",
+                     Host.Query("SELECT PasswordID, Description FROM Auditing ORDER BY AuditID"))
     End Sub
 
     <Fact>
