@@ -359,8 +359,7 @@ Public Class admin_passwords_bulkmove
 
         ' The key "RunJavascript" is also used by ShowPasswords. Each postback registers only one
         ' of the two scripts.
-        Dim str As String = "processComplete();"
-        ScriptManager.RegisterStartupScript(Me, Page.GetType, "RunJavascript", str.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Page.GetType, "RunJavascript", "processComplete();", True)
 
     End Sub
 
@@ -422,8 +421,7 @@ Public Class admin_passwords_bulkmove
 
         SourcePasswordsCount.Text = "Count: " & SourcePasswords.Items.Count
 
-        Dim str As String = "clearLoadingAnimation();"
-        ScriptManager.RegisterStartupScript(Me, Page.GetType, "RunJavascript", str.ToString, True)
+        ScriptManager.RegisterStartupScript(Me, Page.GetType, "RunJavascript", "clearLoadingAnimation();", True)
 
     End Sub
 
