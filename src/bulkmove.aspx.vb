@@ -99,54 +99,54 @@ Public Class admin_passwords_bulkmove
             ' destination. The value is compared as the text "False".
             If dr("Folder").ToString = False.ToString Then
 
-                Dim item1 As New RadListBoxItem
+                Dim sourceItem As New RadListBoxItem
 
                 ' A root-level list has TreePath "\", so no extra separator is added. For example,
                 ' "\" plus "Web" gives "\Web", while "\IT\Servers" plus "Web" gives
                 ' "\IT\Servers\Web".
                 If dr("TreePath").ToString = "\" Then
-                    item1.Text = dr("TreePath").ToString & dr("PasswordList")
+                    sourceItem.Text = dr("TreePath").ToString & dr("PasswordList")
                 Else
-                    item1.Text = dr("TreePath").ToString & "\" & dr("PasswordList")
+                    sourceItem.Text = dr("TreePath").ToString & "\" & dr("PasswordList")
                 End If
 
-                item1.Value = dr("PasswordListID")
+                sourceItem.Value = dr("PasswordListID")
                 ' ControlChars.Cr puts the tree path on its own line below the description in the
                 ' tooltip.
-                item1.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
-                item1.Attributes.Add("PasswordList", dr("PasswordList"))
-                item1.Attributes.Add("TreePath", dr("TreePath").ToString)
+                sourceItem.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
+                sourceItem.Attributes.Add("PasswordList", dr("PasswordList"))
+                sourceItem.Attributes.Add("TreePath", dr("TreePath").ToString)
 
                 If dr("ImageFileName").ToString = "" Then
-                    item1.ImageUrl = "~/images/bullet_key.png"
+                    sourceItem.ImageUrl = "~/images/bullet_key.png"
                 Else
                     ' ImageFileName is a file name inside /images/LookupImages/. An empty value
                     ' falls back to the default key bullet.
-                    item1.ImageUrl = "/images/LookupImages/" & dr("ImageFileName").ToString
+                    sourceItem.ImageUrl = "/images/LookupImages/" & dr("ImageFileName").ToString
                 End If
                 ' The insert position has no effect on what the user sees, because SortItems
                 ' reorders the box after the loop.
-                SourcePasswordLists.Items.Insert(counter, item1)
+                SourcePasswordLists.Items.Insert(counter, sourceItem)
 
-                Dim item2 As New RadListBoxItem
+                Dim destinationItem As New RadListBoxItem
 
-                item2.Value = dr("PasswordListID")
-                item2.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
-                item2.Attributes.Add("PasswordList", dr("PasswordList"))
-                item2.Attributes.Add("TreePath", dr("TreePath").ToString)
+                destinationItem.Value = dr("PasswordListID")
+                destinationItem.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
+                destinationItem.Attributes.Add("PasswordList", dr("PasswordList"))
+                destinationItem.Attributes.Add("TreePath", dr("TreePath").ToString)
 
                 If dr("TreePath").ToString = "\" Then
-                    item2.Text = dr("TreePath").ToString & dr("PasswordList")
+                    destinationItem.Text = dr("TreePath").ToString & dr("PasswordList")
                 Else
-                    item2.Text = dr("TreePath").ToString & "\" & dr("PasswordList")
+                    destinationItem.Text = dr("TreePath").ToString & "\" & dr("PasswordList")
                 End If
 
                 If dr("ImageFileName").ToString = "" Then
-                    item2.ImageUrl = "~/images/bullet_key.png"
+                    destinationItem.ImageUrl = "~/images/bullet_key.png"
                 Else
-                    item2.ImageUrl = "/images/LookupImages/" & dr("ImageFileName").ToString
+                    destinationItem.ImageUrl = "/images/LookupImages/" & dr("ImageFileName").ToString
                 End If
-                DestinationPasswordList.Items.Insert(counter, item2)
+                DestinationPasswordList.Items.Insert(counter, destinationItem)
 
                 counter = counter + 1
             End If
@@ -379,36 +379,36 @@ Public Class admin_passwords_bulkmove
 
         Me.SourcePasswords.Items.Clear()
 
-        For Each item1 As RadListBoxItem In Me.SourcePasswordLists.SelectedItems
+        For Each passwordListItem As RadListBoxItem In Me.SourcePasswordLists.SelectedItems
 
-            Dim dt As DataTable = Password.QueryPasswords_Admin(item1.Value, "")
+            Dim dt As DataTable = Password.QueryPasswords_Admin(passwordListItem.Value, "")
 
             Dim counter As Integer = 0
             For Each dr As DataRow In dt.Rows
 
-                Dim item2 As New RadListBoxItem
-                item2.Text = dr("Title")
-                item2.Value = dr("PasswordID")
-                item2.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
-                item2.ImageUrl = item1.ImageUrl
-                item2.Attributes.Add("PasswordListID", item1.Value)
-                item2.Attributes.Add("PasswordList", item1.Attributes("PasswordList"))
-                item2.Attributes.Add("TreePath", item1.Attributes("TreePath"))
-                Me.SourcePasswords.Items.Insert(counter, item2)
+                Dim passwordItem As New RadListBoxItem
+                passwordItem.Text = dr("Title")
+                passwordItem.Value = dr("PasswordID")
+                passwordItem.ToolTip = dr("Description") & ControlChars.Cr & "(Tree Path = " & dr("TreePath").ToString & ")"
+                passwordItem.ImageUrl = passwordListItem.ImageUrl
+                passwordItem.Attributes.Add("PasswordListID", passwordListItem.Value)
+                passwordItem.Attributes.Add("PasswordList", passwordListItem.Attributes("PasswordList"))
+                passwordItem.Attributes.Add("TreePath", passwordListItem.Attributes("TreePath"))
+                Me.SourcePasswords.Items.Insert(counter, passwordItem)
 
                 ' Reset-enabled passwords are blocked only when copying; a move leaves them
                 ' selectable. Because of this rule, changing the Copy/Move choice reloads the
                 ' passwords. The flag is compared as the text "True".
                 If dr("PasswordResetEnabled") = "True" And CopyMoveRadioList.SelectedValue <> "Move" Then
-                    ' counter is the index the item was just inserted at, so this targets item2.
-                    ' counter restarts at 0 for each source list, which puts each later list's
-                    ' passwords ahead of the earlier ones until the sort below runs.
+                    ' counter is the index the item was just inserted at, so this targets
+                    ' passwordItem. counter restarts at 0 for each source list, which puts each
+                    ' later list's passwords ahead of the earlier ones until the sort below runs.
                     Me.SourcePasswords.Items(counter).Enabled = False
                     Me.SourcePasswords.Items(counter).ToolTip = "You cannot Copy a Reset Enabled Password to a different Password List."
                 End If
 
                 counter = counter + 1
-                item2 = Nothing
+                passwordItem = Nothing
             Next
             Me.SourcePasswords.DataBind()
             Me.SourcePasswords.SortItems()
