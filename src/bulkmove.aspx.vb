@@ -408,7 +408,6 @@ Public Class admin_passwords_bulkmove
                 End If
 
                 counter = counter + 1
-                passwordItem = Nothing
             Next
             Me.SourcePasswords.DataBind()
             Me.SourcePasswords.SortItems()
