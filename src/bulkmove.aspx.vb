@@ -308,7 +308,7 @@ Public Class admin_passwords_bulkmove
 
     Protected Sub MoveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveButton.Click
 
-        ' Check that something is selected in both source lists, before proceeding
+        ' Check that a source password and a destination list are selected, before proceeding
         If SourcePasswords.SelectedItems.Count = 0 Or DestinationPasswordList.SelectedItems.Count = 0 Then
 
             RadAjaxManager1.Alert("Please select at least one Source Password, and one Destination Password List, before clicking on the 'Move' button.")
